@@ -1,0 +1,64 @@
+Public Class frM
+
+    Dim iSt As Integer
+    Dim DrvCount As Integer
+
+    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        DrvCount = My.Computer.FileSystem.Drives.Count
+        ' Letters c to z sit at indices 0 to 23; 3 drives gives start index 2, "e".
+        iSt = DrvCount - 1
+        For i As Integer = iSt To 23
+            lstLetters.SelectedIndex = i
+            ' Text now holds the selected letter; a missing root means the letter is free.
+            If My.Computer.FileSystem.DirectoryExists(lstLetters.Text & ":") = False Then
+                comDrive.Items.Add(lstLetters.Text & ":")
+            End If
+        Next
+    End Sub
+
+    Private Sub tTarget_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles tTarget.MouseClick
+        On Error Resume Next
+        FBD.ShowDialog()
+        tTarget.Text = FBD.SelectedPath
+    End Sub
+
+    Private Sub cmdCreate_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdCreate.Click
+        On Error Resume Next
+        If MsgBox("Are you sure want to create Virtual Drive?", MsgBoxStyle.Question + MsgBoxStyle.YesNo, "Confirm") = MsgBoxResult.Yes Then
+            ' Each create appends here, so a saved script recreates every drive of this session; q
+            ' is a double quote that keeps paths with spaces whole.
+            tScript.Text = tScript.Text & Environment.NewLine & "subst " & comDrive.Text & " " & q.Text & tTarget.Text & q.Text
+            My.Computer.FileSystem.WriteAllText("D:\tmpr1.cmd", tScript.Text, False)
+            ' Shell returns without waiting, so the message below can show before subst ends.
+            Shell("D:\tmpr1.cmd")
+            If MsgBox("Virtual drive(s) will be erased in computer shutdown or reboot. Do you want to save script? This will be help you to recreate drives. Click 'No' to continue anyway.", MsgBoxStyle.Information + MsgBoxStyle.YesNo, "Information") = MsgBoxResult.Yes Then
+                SFD.ShowDialog()
+                ' After a cancelled dialog FileName is empty and the failed write is skipped.
+                My.Computer.FileSystem.WriteAllText(SFD.FileName, tScript.Text, False)
+            End If
+            MsgBox("Virtual drive created!", MsgBoxStyle.Information, "Done")
+            On Error Resume Next
+        End If
+    End Sub
+
+    Private Sub cmdRunScript_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdRunScript.Click
+        On Error Resume Next
+        OFD.ShowDialog()
+        If MsgBox("Are you sure want to run this script?", MsgBoxStyle.Question + MsgBoxStyle.YesNo, "Confirm") = MsgBoxResult.Yes Then
+            tSc2.Text = My.Computer.FileSystem.ReadAllText(OFD.FileName)
+            My.Computer.FileSystem.WriteAllText("D:\tmpr1.cmd", tSc2.Text, False)
+            Shell("D:\tmpr1.cmd")
+            MsgBox("Virtual drive created!", MsgBoxStyle.Information, "Done")
+        End If
+    End Sub
+
+    Private Sub cmdClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdClose.Click
+        On Error Resume Next
+        My.Computer.FileSystem.DeleteFile("D:\tmpr1.cmd")
+        Me.Close()
+    End Sub
+
+    Private Sub cmdHelp_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdHelp.Click
+        frHelp.Show()
+    End Sub
+End Class
