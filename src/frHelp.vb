@@ -1,0 +1,3 @@
+Public Class frHelp
+
+End Class
