@@ -2,7 +2,7 @@ Public Class FrMTests
     Private ReadOnly dir As String = IO.Path.Combine(IO.Path.GetTempPath(), IO.Path.GetRandomFileName())
     Private ReadOnly f As frM
 
-    ' Each test runs in a fresh working folder.
+    ' Each test runs in a fresh working folder, where the program writes D:\tmpr1.cmd and the stand-in makes its drives.
     Public Sub New()
         IO.Directory.CreateDirectory(IO.Path.Combine(dir, "e:"))
         For Each folder In {"folder one", "folder two"}
@@ -13,6 +13,42 @@ Public Class FrMTests
         f = New frM
         f.Show()
     End Sub
+
+    ' Answers the dialogs that open, in turn, as a user would: a button's text, or a file name typed into a file dialog and saved or opened.
+    Private Sub Answer(ParamArray answers() As String)
+        Dim queue As New Queue(Of String)(answers)
+        Dim answered As New List(Of Form)
+        Dim t As New Timer With {.Interval = 100}
+        AddHandler t.Tick,
+            Sub()
+                For Each d As Form In Application.OpenForms.Cast(Of Form)().ToList()
+                    If queue.Count = 0 OrElse TypeOf d Is frM OrElse answered.Contains(d) Then Continue For
+                    Dim buttons = d.Controls.OfType(Of Button)()
+                    Dim a As String = queue.Dequeue()
+                    If a.Contains(IO.Path.DirectorySeparatorChar) Then
+                        d.Controls.OfType(Of ComboBox)().First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = a
+                        buttons.First(Function(b) b.Text = "Save" OrElse b.Text = "Open").PerformClick()
+                    Else
+                        buttons.First(Function(b) b.Text = a).PerformClick()
+                    End If
+                    answered.Add(d)
+                Next
+                If queue.Count = 0 Then t.Stop()
+            End Sub
+        t.Start()
+    End Sub
+
+    Private Sub Create(letter As String, folder As String, ParamArray answers() As String)
+        f.comDrive.Text = letter
+        f.tTarget.Text = IO.Path.Combine(dir, folder)
+        Answer(answers)
+        f.cmdCreate.PerformClick()
+    End Sub
+
+    ' Each folder holds a file of its own name, so the letter maps to the folder when that file is seen through it.
+    Private Function Maps(letter As String, folder As String) As Boolean
+        Return IO.File.Exists(IO.Path.Combine(letter, folder))
+    End Function
 
     <Fact>
     Public Sub OffersTheFreeLettersFromTheDriveCountOn()
@@ -27,5 +63,50 @@ Public Class FrMTests
         Dim help = Application.OpenForms.OfType(Of frHelp)().Single()
         help.Close()
         Assert.Contains("Run Script", help.Label1.Text)
+    End Sub
+
+    <Fact>
+    Public Sub CreateMapsTheLetterAndSavesTheScript()
+        Dim first = IO.Path.Combine(dir, "first.vdScript"), second = IO.Path.Combine(dir, "second.vdScript")
+        Create("f:", "folder one", "Yes", "Yes", first, "OK")
+        Assert.True(Maps("f:", "folder one"))
+        Assert.EndsWith("subst f: """ & IO.Path.Combine(dir, "folder one") & """", IO.File.ReadAllText(first))
+        Create("g:", "folder two", "Yes", "Yes", second, "OK")
+        Assert.True(Maps("g:", "folder two"))
+        Assert.EndsWith("subst f: """ & IO.Path.Combine(dir, "folder one") & """" & Environment.NewLine & "subst g: """ & IO.Path.Combine(dir, "folder two") & """", IO.File.ReadAllText(second))
+    End Sub
+
+    <Fact>
+    Public Sub CreateWritesNoScriptWhenSavingIsDeclinedOrCancelled()
+        Create("f:", "folder one", "Yes", "No", "OK")
+        Create("g:", "folder two", "Yes", "Yes", "Cancel", "OK")
+        Assert.True(Maps("g:", "folder two"))
+        Assert.Empty(IO.Directory.GetFiles(dir, "*.vdScript"))
+    End Sub
+
+    <Fact>
+    Public Sub RunScriptMakesEveryDriveItNames()
+        Dim script = IO.Path.Combine(dir, "saved.vdScript")
+        IO.File.WriteAllText(script, "echo off" & vbCrLf & "cd" & vbCrLf & "subst h: """ & IO.Path.Combine(dir, "folder one") & """" & vbCrLf & "subst i: """ & IO.Path.Combine(dir, "folder two") & """")
+        Answer(script, "Yes", "OK")
+        f.cmdRunScript.PerformClick()
+        Assert.True(Maps("h:", "folder one"))
+        Assert.True(Maps("i:", "folder two"))
+    End Sub
+
+    <Fact>
+    Public Sub CloseDeletesTheCommandFileAndClosesTheWindow()
+        IO.File.WriteAllText("D:\tmpr1.cmd", "echo off")
+        f.cmdClose.PerformClick()
+        Assert.False(IO.File.Exists("D:\tmpr1.cmd"))
+        Assert.True(f.IsDisposed)
+    End Sub
+
+    <Fact>
+    Public Sub ClickingTheTargetBoxPutsTheChosenFolderIntoIt()
+        f.FBD.SelectedPath = IO.Path.Combine(dir, "folder two")
+        Answer("OK")
+        GetType(Control).GetMethod("OnMouseClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f.tTarget, {New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0)})
+        Assert.Equal(IO.Path.Combine(dir, "folder two"), f.tTarget.Text)
     End Sub
 End Class
