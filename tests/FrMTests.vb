@@ -50,6 +50,11 @@ Public Class FrMTests
         Return IO.File.Exists(IO.Path.Combine(letter, folder))
     End Function
 
+    ' The line the program writes for a drive: subst, the letter and the quoted folder.
+    Private Function SubstLine(letter As String, folder As String) As String
+        Return "subst " & letter & " """ & IO.Path.Combine(dir, folder) & """"
+    End Function
+
     <Fact>
     Public Sub OffersTheFreeLettersFromTheDriveCountOn()
         Dim letters = "cdefghijklmnopqrstuvwxyz".Substring(New Devices.Computer().FileSystem.Drives.Count - 1)
@@ -70,10 +75,10 @@ Public Class FrMTests
         Dim first = IO.Path.Combine(dir, "first.vdScript"), second = IO.Path.Combine(dir, "second.vdScript")
         Create("f:", "folder one", "Yes", "Yes", first, "OK")
         Assert.True(Maps("f:", "folder one"))
-        Assert.EndsWith("subst f: """ & IO.Path.Combine(dir, "folder one") & """", IO.File.ReadAllText(first))
+        Assert.EndsWith(SubstLine("f:", "folder one"), IO.File.ReadAllText(first))
         Create("g:", "folder two", "Yes", "Yes", second, "OK")
         Assert.True(Maps("g:", "folder two"))
-        Assert.EndsWith("subst f: """ & IO.Path.Combine(dir, "folder one") & """" & Environment.NewLine & "subst g: """ & IO.Path.Combine(dir, "folder two") & """", IO.File.ReadAllText(second))
+        Assert.EndsWith(SubstLine("f:", "folder one") & Environment.NewLine & SubstLine("g:", "folder two"), IO.File.ReadAllText(second))
     End Sub
 
     <Fact>
@@ -87,7 +92,7 @@ Public Class FrMTests
     <Fact>
     Public Sub RunScriptMakesEveryDriveItNames()
         Dim script = IO.Path.Combine(dir, "saved.vdScript")
-        IO.File.WriteAllText(script, "echo off" & vbCrLf & "cd" & vbCrLf & "subst h: """ & IO.Path.Combine(dir, "folder one") & """" & vbCrLf & "subst i: """ & IO.Path.Combine(dir, "folder two") & """")
+        IO.File.WriteAllText(script, "echo off" & vbCrLf & "cd" & vbCrLf & SubstLine("h:", "folder one") & vbCrLf & SubstLine("i:", "folder two"))
         Answer(script, "Yes", "OK")
         f.cmdRunScript.PerformClick()
         Assert.True(Maps("h:", "folder one"))
