@@ -2,6 +2,8 @@ Public Class frM
 
     Dim iSt As Integer
     Dim DrvCount As Integer
+    ' The command file sits in the user's own temp folder, not in a drive root that other users share.
+    Dim CmdFile As String = IO.Path.Combine(IO.Path.GetTempPath(), "tmpr1.cmd")
 
     Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         DrvCount = My.Computer.FileSystem.Drives.Count
@@ -28,9 +30,9 @@ Public Class frM
             ' Each create appends here, so a saved script recreates every drive of this session; q
             ' is a double quote that keeps paths with spaces whole.
             tScript.Text = tScript.Text & Environment.NewLine & "subst " & comDrive.Text & " " & q.Text & tTarget.Text & q.Text
-            My.Computer.FileSystem.WriteAllText("D:\tmpr1.cmd", tScript.Text, False)
+            My.Computer.FileSystem.WriteAllText(CmdFile, tScript.Text, False)
             ' Shell returns without waiting, so the message below can show before subst ends.
-            Shell("D:\tmpr1.cmd")
+            Shell(q.Text & CmdFile & q.Text)
             If MsgBox("Virtual drive(s) will be erased in computer shutdown or reboot. Do you want to save script? This will be help you to recreate drives. Click 'No' to continue anyway.", MsgBoxStyle.Information + MsgBoxStyle.YesNo, "Information") = MsgBoxResult.Yes Then
                 SFD.ShowDialog()
                 ' After a cancelled dialog FileName is empty and the failed write is skipped.
@@ -46,15 +48,15 @@ Public Class frM
         OFD.ShowDialog()
         If MsgBox("Are you sure want to run this script?", MsgBoxStyle.Question + MsgBoxStyle.YesNo, "Confirm") = MsgBoxResult.Yes Then
             tSc2.Text = My.Computer.FileSystem.ReadAllText(OFD.FileName)
-            My.Computer.FileSystem.WriteAllText("D:\tmpr1.cmd", tSc2.Text, False)
-            Shell("D:\tmpr1.cmd")
+            My.Computer.FileSystem.WriteAllText(CmdFile, tSc2.Text, False)
+            Shell(q.Text & CmdFile & q.Text)
             MsgBox("Virtual drive created!", MsgBoxStyle.Information, "Done")
         End If
     End Sub
 
     Private Sub cmdClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdClose.Click
         On Error Resume Next
-        My.Computer.FileSystem.DeleteFile("D:\tmpr1.cmd")
+        My.Computer.FileSystem.DeleteFile(CmdFile)
         Me.Close()
     End Sub
 

@@ -6,7 +6,7 @@ Public Module CommandInterpreter
     Private Declare Function symlink Lib "libc" (ByVal target As String, ByVal linkPath As String) As Integer
 
     Public Sub Shell(ByVal PathName As String)
-        For Each line As String In My.Computer.FileSystem.ReadAllText(PathName).Split(New Char() {ChrW(13), ChrW(10)})
+        For Each line As String In My.Computer.FileSystem.ReadAllText(PathName.Trim(""""c)).Split(New Char() {ChrW(13), ChrW(10)})
             Dim m = System.Text.RegularExpressions.Regex.Match(line, "^\s*subst\s+(\S+)\s+""?([^""]*)", System.Text.RegularExpressions.RegexOptions.IgnoreCase)
             If m.Success Then symlink(m.Groups(2).Value.TrimEnd(), m.Groups(1).Value)
         Next

@@ -2,8 +2,9 @@ Public Class FrMTests
     Private ReadOnly dir As String = IO.Path.Combine(IO.Path.GetTempPath(), IO.Path.GetRandomFileName())
     Private ReadOnly f As frM
 
-    ' Each test runs in a fresh working folder, where the program writes D:\tmpr1.cmd and the stand-in makes its drives.
+    ' Each test runs in a fresh working folder, where the stand-in makes its drives; D:\tmpr1.cmd can't be written there, as on a machine without a D drive.
     Public Sub New()
+        IO.Directory.CreateDirectory(IO.Path.Combine(dir, "D:\tmpr1.cmd"))
         IO.Directory.CreateDirectory(IO.Path.Combine(dir, "e:"))
         For Each folder In {"folder one", "folder two"}
             IO.Directory.CreateDirectory(IO.Path.Combine(dir, folder))
@@ -101,9 +102,10 @@ Public Class FrMTests
 
     <Fact>
     Public Sub CloseDeletesTheCommandFileAndClosesTheWindow()
-        IO.File.WriteAllText("D:\tmpr1.cmd", "echo off")
+        Dim cmdFile = IO.Path.Combine(IO.Path.GetTempPath(), "tmpr1.cmd")
+        IO.File.WriteAllText(cmdFile, "echo off")
         f.cmdClose.PerformClick()
-        Assert.False(IO.File.Exists("D:\tmpr1.cmd"))
+        Assert.False(IO.File.Exists(cmdFile))
         Assert.True(f.IsDisposed)
     End Sub
 
