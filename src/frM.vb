@@ -34,9 +34,10 @@ Public Class frM
             ' Shell returns without waiting, so the message below can show before subst ends.
             Shell(q.Text & CmdFile & q.Text)
             If MsgBox("Virtual drive(s) will be erased in computer shutdown or reboot. Do you want to save script? This will be help you to recreate drives. Click 'No' to continue anyway.", MsgBoxStyle.Information + MsgBoxStyle.YesNo, "Information") = MsgBoxResult.Yes Then
-                SFD.ShowDialog()
-                ' After a cancelled dialog FileName is empty and the failed write is skipped.
-                My.Computer.FileSystem.WriteAllText(SFD.FileName, tScript.Text, False)
+                ' A cancelled dialog keeps the name it last saved to, so only a chosen file is written.
+                If SFD.ShowDialog() = DialogResult.OK Then
+                    My.Computer.FileSystem.WriteAllText(SFD.FileName, tScript.Text, False)
+                End If
             End If
             MsgBox("Virtual drive created!", MsgBoxStyle.Information, "Done")
             On Error Resume Next
@@ -45,7 +46,7 @@ Public Class frM
 
     Private Sub cmdRunScript_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdRunScript.Click
         On Error Resume Next
-        OFD.ShowDialog()
+        If OFD.ShowDialog() <> DialogResult.OK Then Exit Sub
         If MsgBox("Are you sure want to run this script?", MsgBoxStyle.Question + MsgBoxStyle.YesNo, "Confirm") = MsgBoxResult.Yes Then
             tSc2.Text = My.Computer.FileSystem.ReadAllText(OFD.FileName)
             My.Computer.FileSystem.WriteAllText(CmdFile, tSc2.Text, False)

@@ -80,6 +80,8 @@ Public Class FrMTests
         Create("g:", "folder two", "Yes", "Yes", second, "OK")
         Assert.True(Maps("g:", "folder two"))
         Assert.EndsWith(SubstLine("f:", "folder one") & Environment.NewLine & SubstLine("g:", "folder two"), IO.File.ReadAllText(second))
+        Create("h:", "folder one", "Yes", "Yes", "Cancel", "OK")
+        Assert.DoesNotContain("h:", IO.File.ReadAllText(second))
     End Sub
 
     <Fact>
