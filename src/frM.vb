@@ -7,12 +7,12 @@ Public Class frM
 
     Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         DrvCount = My.Computer.FileSystem.Drives.Count
-        ' Letters c to z sit at indices 0 to 23; 3 drives gives start index 2, "e".
-        iSt = DrvCount - 1
+        ' Letters c to z sit at indices 0 to 23; each is checked, as drives need not sit side by side.
+        iSt = 0
         For i As Integer = iSt To 23
             lstLetters.SelectedIndex = i
-            ' Text now holds the selected letter; a missing root means the letter is free.
-            If My.Computer.FileSystem.DirectoryExists(lstLetters.Text & ":") = False Then
+            ' Text now holds the selected letter; it is free when it has no root and no drive, even an empty one.
+            If My.Computer.FileSystem.DirectoryExists(lstLetters.Text & ":") = False And Array.IndexOf(IO.Directory.GetLogicalDrives(), UCase(lstLetters.Text) & ":\") < 0 Then
                 comDrive.Items.Add(lstLetters.Text & ":")
             End If
         Next

@@ -57,9 +57,8 @@ Public Class FrMTests
     End Function
 
     <Fact>
-    Public Sub OffersTheFreeLettersFromTheDriveCountOn()
-        Dim letters = "cdefghijklmnopqrstuvwxyz".Substring(New Devices.Computer().FileSystem.Drives.Count - 1)
-        Dim expected = letters.Replace("e", "").Select(Function(c) c & ":")
+    Public Sub OffersEveryFreeLetterFromCOn()
+        Dim expected = "cdefghijklmnopqrstuvwxyz".Replace("e", "").Select(Function(c) c & ":")
         Assert.Equal(expected, f.comDrive.Items.Cast(Of String)())
     End Sub
 
