@@ -26,6 +26,10 @@ Public Class frM
 
     Private Sub cmdCreate_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdCreate.Click
         On Error Resume Next
+        If comDrive.Text = "" Or tTarget.Text = "" Then
+            MsgBox("Select drive letter and target first.", MsgBoxStyle.Information, "Information")
+            Exit Sub
+        End If
         If MsgBox("Are you sure want to create Virtual Drive?", MsgBoxStyle.Question + MsgBoxStyle.YesNo, "Confirm") = MsgBoxResult.Yes Then
             ' Each create appends here, so a saved script recreates every drive of this session; q
             ' is a double quote that keeps paths with spaces whole.
