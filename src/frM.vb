@@ -5,7 +5,7 @@ Public Class frM
     ' The command file sits in the user's own temp folder, not in a drive root that other users share.
     Dim CmdFile As String = IO.Path.Combine(IO.Path.GetTempPath(), "tmpr1.cmd")
 
-    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frM_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         DrvCount = My.Computer.FileSystem.Drives.Count
         ' Letters c to z sit at indices 0 to 23; each is checked, as drives need not sit side by side.
         iSt = 0
