@@ -1,15 +1,11 @@
 Public Class frM
 
-    Dim iSt As Integer
-    Dim DrvCount As Integer
     ' The command file sits in the user's own temp folder, not in a drive root that other users share.
     Dim CmdFile As String = IO.Path.Combine(IO.Path.GetTempPath(), "tmpr1.cmd")
 
     Private Sub frM_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        DrvCount = My.Computer.FileSystem.Drives.Count
         ' Letters c to z sit at indices 0 to 23; each is checked, as drives need not sit side by side.
-        iSt = 0
-        For i As Integer = iSt To 23
+        For i As Integer = 0 To 23
             lstLetters.SelectedIndex = i
             ' Text now holds the selected letter; it is free when it has no root and no drive, even an empty one.
             If My.Computer.FileSystem.DirectoryExists(lstLetters.Text & ":") = False And Array.IndexOf(IO.Directory.GetLogicalDrives(), UCase(lstLetters.Text) & ":\") < 0 Then
