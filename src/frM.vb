@@ -40,7 +40,6 @@ Public Class frM
                 End If
             End If
             MsgBox("Virtual drive created!", MsgBoxStyle.Information, "Done")
-            On Error Resume Next
         End If
     End Sub
 
