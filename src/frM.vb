@@ -5,10 +5,11 @@ Public Class frM
 
     Private Sub frM_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Letters c to z sit at indices 0 to 23; each is checked, as drives need not sit side by side.
+        Dim drives() As String = IO.Directory.GetLogicalDrives()
         For i As Integer = 0 To 23
             lstLetters.SelectedIndex = i
             ' Text now holds the selected letter; it is free when it has no root and no drive, even an empty one.
-            If My.Computer.FileSystem.DirectoryExists(lstLetters.Text & ":") = False And Array.IndexOf(IO.Directory.GetLogicalDrives(), UCase(lstLetters.Text) & ":\") < 0 Then
+            If My.Computer.FileSystem.DirectoryExists(lstLetters.Text & ":") = False And Array.IndexOf(drives, UCase(lstLetters.Text) & ":\") < 0 Then
                 comDrive.Items.Add(lstLetters.Text & ":")
             End If
         Next
